@@ -263,6 +263,208 @@ Friend Class frmCTDesign
 
         WireDia = tempDia
     End Function
+    ''' <summary>
+    ''' Designs a CT for a switching power supply. txtFrequency is in kHz and txtDutyCyc is the
+    ''' duty cycle, so the on time is D / (1000 * f) seconds. The core is the first ferrite toroid
+    ''' of the checked material that holds the secondary and gives at least the required L.
+    ''' </summary>
+    Private Sub SMPS()
+        Dim intError As Integer
+        Dim sngTurns As Single
+        Dim sngIsec As Single
+        Dim sngReqL As Single
+        Dim sngActL As Single
+        Dim AWG As Single
+        Dim sngDia As Single
+        Dim sngResID As Single
+        Dim sngR As Single
+        Dim rsCores As DAO.Recordset
+
+        ErrorSMPS(intError)
+        sngTurns = CSng(txtRatio.Text)
+        sngIsec = CSng(txtPriCurrent.Text) / sngTurns
+        sngReqL = 1000 * CSng(txtVoltage.Text) * (CSng(txtDutyCyc.Text) / (1000 * CSng(txtFrequency.Text))) / (0.1 * sngIsec)
+        AWG = WireGauge(sngIsec)
+        sngDia = WireDia(AWG)
+
+        rsCores = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath, False, True, "Text;").OpenRecordset("Cores#csv")
+        Do While Not rsCores.EOF
+            ' AL is in mH per thousand turns.
+            sngActL = rsCores.Fields("AL").Value * (sngTurns / 1000) ^ 2
+            If CoreMatches(rsCores, "S") AndAlso Winding(rsCores, sngTurns, sngDia, sngResID, sngR) AndAlso sngActL >= sngReqL Then Exit Do
+            rsCores.MoveNext()
+        Loop
+        If ShowCore(rsCores) Then
+            txtRequiredL.Text = VB6.Format(sngReqL, "0.000")
+            txtWireSize.Text = VB6.Format(AWG, "0")
+            txtActualL.Text = VB6.Format(sngActL, "0.000")
+            txtResID.Text = VB6.Format(sngResID, "0.000")
+        End If
+    End Sub
+    ''' <summary>
+    ''' Designs a traditional CT. txtVoltage is the burden in ohms and txtDutyCyc is Bmax in gauss.
+    ''' The core is the first tape-wound core of the checked material and thickness that holds the
+    ''' secondary and stays at or below Bmax while driving the burden and the winding.
+    ''' </summary>
+    Private Sub TradCT()
+        Dim intError As Integer
+        Dim sngTurns As Single
+        Dim sngIsec As Single
+        Dim sngFreq As Single
+        Dim sngB As Single
+        Dim sngAccuracy As Single
+        Dim sngLosses As Single
+        Dim AWG As Single
+        Dim sngDia As Single
+        Dim sngResID As Single
+        Dim sngR As Single
+        Dim rsCores As DAO.Recordset
+
+        ErrorTradCT(intError)
+        sngTurns = CSng(txtRatio.Text)
+        sngIsec = CSng(txtPriCurrent.Text) / sngTurns
+        sngFreq = CSng(txtFrequency.Text)
+        AWG = WireGauge(sngIsec)
+        sngDia = WireDia(AWG)
+
+        rsCores = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath, False, True, "Text;").OpenRecordset("Cores#csv")
+        Do While Not rsCores.EOF
+            If CoreMatches(rsCores, "T") AndAlso Winding(rsCores, sngTurns, sngDia, sngResID, sngR) Then
+                ' Peak flux density in gauss for the secondary voltage across burden and winding.
+                sngB = sngIsec * (CSng(txtVoltage.Text) + sngR) * 100000000.0 / (4.44 * sngFreq * sngTurns * rsCores.Fields("Ae").Value)
+                If sngB <= CSng(txtDutyCyc.Text) Then
+                    ' The magnetizing current is what the core takes from the secondary current.
+                    sngAccuracy = 100 * (1 - (sngB / rsCores.Fields("Mu").Value) * rsCores.Fields("le").Value / (0.4 * System.Math.PI * sngTurns) / sngIsec)
+                    ' Copper loss, plus core loss scaled from 60 Hz and 10,000 gauss.
+                    sngLosses = 1000 * sngIsec ^ 2 * sngR + rsCores.Fields("Pc").Value * (sngFreq / 60) * (sngB / 10000) ^ 2 * rsCores.Fields("Ae").Value * rsCores.Fields("le").Value
+                    Exit Do
+                End If
+            End If
+            rsCores.MoveNext()
+        Loop
+        If ShowCore(rsCores) Then
+            txtRequiredL.Text = VB6.Format(sngAccuracy, "0.00")
+            txtWireSize.Text = VB6.Format(AWG, "0")
+            txtActualL.Text = VB6.Format(sngLosses, "0.00")
+            txtResID.Text = VB6.Format(sngResID, "0.000")
+        End If
+    End Sub
+    ''' <summary>
+    ''' Designs a gapped core for a Hall effect sensor. The sensor's output and sensitivity set the
+    ''' largest flux density in the gap, and the gap is the larger of what that allows and the
+    ''' sensor's thickness. The primary winding is txtRatio turns of the size in txtCurDens.
+    ''' </summary>
+    Private Sub Hall()
+        Dim intError As Integer
+        Dim sngTurns As Single
+        Dim sngIpri As Single
+        Dim sngBmax As Single
+        Dim sngGap As Single
+        Dim sngMuEff As Single
+        Dim sngResID As Single
+        Dim sngR As Single
+        Dim rsCores As DAO.Recordset
+
+        ErrorHall(intError)
+        sngTurns = CSng(txtRatio.Text)
+        sngIpri = CSng(txtPriCurrent.Text)
+        sngBmax = 1000 * CSng(txtVoltage.Text) / CSng(txtFrequency.Text)
+        sngGap = 0.4 * System.Math.PI * sngTurns * sngIpri / sngBmax / 2.54
+        If sngGap < CSng(txtDutyCyc.Text) / 25.4 Then sngGap = CSng(txtDutyCyc.Text) / 25.4
+
+        rsCores = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath, False, True, "Text;").OpenRecordset("Cores#csv")
+        Do While Not rsCores.EOF
+            If CoreMatches(rsCores, "H") AndAlso Winding(rsCores, sngTurns, CSng(txtCurDens.Text), sngResID, sngR) AndAlso rsCores.Fields("le").Value > 2.54 * sngGap Then
+                sngMuEff = rsCores.Fields("Mu").Value / (1 + rsCores.Fields("Mu").Value * 2.54 * sngGap / rsCores.Fields("le").Value)
+                Exit Do
+            End If
+            rsCores.MoveNext()
+        Loop
+        If ShowCore(rsCores) Then
+            txtRequiredL.Text = VB6.Format(sngGap, "0.000")
+            txtWireSize.Text = VB6.Format(sngMuEff, "0.00")
+            txtActualL.Text = VB6.Format(sngTurns * sngIpri / sngBmax, "0.000")
+        End If
+    End Sub
+    ''' <summary>
+    ''' Returns the finest gauge from 42 down to 12 whose copper area, 10370 / DCR circular mils,
+    ''' carries the secondary current at the density in txtCurDens. Gauge 12 is returned when none
+    ''' does.
+    ''' </summary>
+    Private Function WireGauge(ByVal sngIsec As Single) As Single
+        Dim AWG As Single
+        AWG = 42
+        Do While AWG > 12
+            WireDia(AWG)
+            If 10370 / DCR >= sngIsec / CSng(txtCurDens.Text) * 197353 Then Exit Do
+            AWG = AWG - 1
+        Loop
+        WireGauge = AWG
+    End Function
+    ''' <summary>
+    ''' Winds Turns turns of diameter Dia on the core at the current row. It fits when a layer holds
+    ''' at least one turn and the layers leave some of the ID open. ResID and R, the winding
+    ''' resistance in ohms from the DCR that WireDia last set, are returned for a fitting core.
+    ''' </summary>
+    Private Function Winding(ByVal rsCores As DAO.Recordset, ByVal Turns As Single, ByVal Dia As Single, ByRef ResID As Single, ByRef R As Single) As Boolean
+        Dim TPL As Single
+        TPL = Int(System.Math.PI * (rsCores.Fields("ID").Value - Dia) / Dia)
+        If TPL < 1 Then Return False
+        ResID = rsCores.Fields("ID").Value - 2 * ExcelGlobal_definst.WorksheetFunction.RoundUp(Turns / TPL, 0) * Dia
+        ' The mean turn length in inches is (OD - ID) + 2 * Ht, and DCR is ohms per thousand feet.
+        R = Turns * ((rsCores.Fields("OD").Value - rsCores.Fields("ID").Value) + 2 * rsCores.Fields("Ht").Value) / 12 * DCR / 1000
+        Winding = ResID > 0
+    End Function
+    ''' <summary>
+    ''' True when the current row is a core of the given type in the checked material and, for
+    ''' tape-wound cores, the checked thickness. The material codes are the ones the design files
+    ''' keep, 1 to 3 for the first to the third option, and other types have thickness 0.
+    ''' </summary>
+    Private Function CoreMatches(ByVal rsCores As DAO.Recordset, ByVal strType As String) As Boolean
+        Dim intMatType As Integer
+        Dim intThickness As Integer
+        If optFperm.Checked Then
+            intMatType = 1
+        ElseIf optJperm.Checked Then
+            intMatType = 2
+        ElseIf optWperm.Checked Then
+            intMatType = 3
+        End If
+        If strType = "T" Then
+            If opt1mil.Checked Then
+                intThickness = 1
+            ElseIf opt2mil.Checked Then
+                intThickness = 2
+            ElseIf opt4mil.Checked Then
+                intThickness = 4
+            End If
+        End If
+        CoreMatches = rsCores.Fields("Type").Value = strType And rsCores.Fields("Mat").Value = intMatType And rsCores.Fields("Mil").Value = intThickness
+    End Function
+    ''' <summary>
+    ''' Fills the core boxes from the current row and closes the table. Past the last row no core
+    ''' met the design: the user is told, every output box is cleared and False is returned.
+    ''' </summary>
+    Private Function ShowCore(ByVal rsCores As DAO.Recordset) As Boolean
+        If rsCores.EOF Then
+            rsCores.Close()
+            For Each txtOutput As TextBox In New TextBox() {txtRequiredL, txtWireSize, txtCore, txtActualL, txtResID, txtPartNum, txtID, txtOD, txtHt, txtAe, txtle, txtAL}
+                txtOutput.Text = ""
+            Next
+            MsgBox("No core in the table meets this design." & Chr(13) & Chr(13) & "Please change the design inputs or the material.", MsgBoxStyle.OkOnly, "No Core Found")
+            Return False
+        End If
+        txtPartNum.Text = rsCores.Fields("PartNum").Value
+        txtCore.Text = txtPartNum.Text
+        txtID.Text = VB6.Format(rsCores.Fields("ID").Value, "0.000")
+        txtOD.Text = VB6.Format(rsCores.Fields("OD").Value, "0.000")
+        txtHt.Text = VB6.Format(rsCores.Fields("Ht").Value, "0.000")
+        txtAe.Text = VB6.Format(rsCores.Fields("Ae").Value, "0.000")
+        txtle.Text = VB6.Format(rsCores.Fields("le").Value, "0.00")
+        txtAL.Text = VB6.Format(rsCores.Fields("AL").Value, "0")
+        rsCores.Close()
+        ShowCore = True
+    End Function
     Private Sub cmdExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdExit.Click
         Me.Close()
     End Sub
