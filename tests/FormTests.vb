@@ -105,7 +105,7 @@ Public Class FormTests
     Public Sub Help_IsCompiledBesideTheExecutable()
         Dim Chm As String = Text.Encoding.ASCII.GetString(File.ReadAllBytes(Path.Combine(Path.GetDirectoryName(GetType(frmCTDesign).Assembly.Location), "CT.chm")))
         Assert.StartsWith("ITSF", Chm)
-        Assert.Contains("/CT.htm", Chm)
+        Assert.Contains("/CT.html", Chm)
         Assert.Contains("/CT.hhc", Chm)
         Assert.Contains("/CT.hhk", Chm)
     End Sub
