@@ -31,17 +31,17 @@ Friend Class frmCTDesign
     ''' zero. intError is always returned as 0. txtVoltage is read here as burden resistance.
     ''' </summary>
     Private Sub ErrorTradCT(ByRef intError As Integer)
-        Dim NewVal As Single
+        Dim NewVal As String
         intError = 0
-        ' The IsNumeric loop has to run before the matching "<= 0" loop, because CDbl throws on
-        ' text that is not numeric.
+        ' Each IsNumeric loop runs before the matching "<= 0" loop. That loop tests for a number
+        ' again before CDbl, which throws on text, because its reply can be any text.
         Do While IsNumeric(txtVoltage.Text) = False
             NewVal = InputBox("Burden Resistance field requires a numeric entry." & Chr(13) & Chr(13) & "Please enter a value for Burden Resistance.", "Invalid Entry", "5")
             txtVoltage.Text = NewVal
         Loop
-        ' NewVal is a Single, so any reply that gets through the assignment writes back plain
-        ' numeric text. That keeps the CDbl in this loop from meeting text again.
-        Do While ((CDbl(txtVoltage.Text) <= 0))
+        ' NewVal is the reply as typed. Text, or the empty reply that Cancel gives, is asked for
+        ' again until it is numeric.
+        Do While Not IsNumeric(txtVoltage.Text) OrElse CDbl(txtVoltage.Text) <= 0
             NewVal = InputBox("Burden Resistance field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a value for Burden Resistance.", "Invalid Entry", "5")
             txtVoltage.Text = NewVal
         Loop
@@ -49,7 +49,7 @@ Friend Class frmCTDesign
             NewVal = InputBox("Frequency field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a new value for Frequency.", "Invalid Entry", "60")
             txtFrequency.Text = NewVal
         Loop
-        Do While ((CDbl(txtFrequency.Text) <= 0))
+        Do While Not IsNumeric(txtFrequency.Text) OrElse CDbl(txtFrequency.Text) <= 0
             NewVal = InputBox("Frequency field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a new value for Frequency.", "Invalid Entry", "60")
             txtFrequency.Text = NewVal
         Loop
@@ -57,7 +57,7 @@ Friend Class frmCTDesign
             NewVal = InputBox("Current field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a new value for the Primary Current.", "Invalid Entry", "10")
             txtPriCurrent.Text = NewVal
         Loop
-        Do While ((CDbl(txtPriCurrent.Text) <= 0))
+        Do While Not IsNumeric(txtPriCurrent.Text) OrElse CDbl(txtPriCurrent.Text) <= 0
             NewVal = InputBox("Current field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a new value for the Primary Current.", "Invalid Entry", "10")
             txtPriCurrent.Text = NewVal
         Loop
@@ -65,7 +65,7 @@ Friend Class frmCTDesign
             NewVal = InputBox("Turns Ratio field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a value for the Turns Ratio.", "Invalid Entry", "100")
             txtRatio.Text = NewVal
         Loop
-        Do While ((CDbl(txtRatio.Text) <= 0))
+        Do While Not IsNumeric(txtRatio.Text) OrElse CDbl(txtRatio.Text) <= 0
             NewVal = InputBox("Turns Ratio field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a value for the Turns Ratio.", "Invalid Entry", "100")
             txtRatio.Text = NewVal
         Loop
@@ -73,7 +73,7 @@ Friend Class frmCTDesign
             NewVal = InputBox("Current Density field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a value for Current Density.", "Invalid Entry", "400")
             txtCurDens.Text = NewVal
         Loop
-        Do While ((CDbl(txtCurDens.Text) <= 0))
+        Do While Not IsNumeric(txtCurDens.Text) OrElse CDbl(txtCurDens.Text) <= 0
             NewVal = InputBox("Current Density field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a value for Current Density.", "Invalid Entry", "400")
             txtCurDens.Text = NewVal
         Loop
@@ -85,13 +85,13 @@ Friend Class frmCTDesign
     ''' as 0.
     ''' </summary>
     Private Sub ErrorHall(ByRef intError As Integer)
-        Dim NewVal As Single
+        Dim NewVal As String
         intError = 0
         Do While IsNumeric(txtVoltage.Text) = False
             NewVal = InputBox("Sensor output field requires a numeric entry." & Chr(13) & Chr(13) & "Please enter a value for sensor output.", "Invalid Entry", "2")
             txtVoltage.Text = NewVal
         Loop
-        Do While ((CDbl(txtVoltage.Text) <= 0))
+        Do While Not IsNumeric(txtVoltage.Text) OrElse CDbl(txtVoltage.Text) <= 0
             NewVal = InputBox("Sensor output field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a value for sensor output.", "Invalid Entry", "2")
             txtVoltage.Text = NewVal
         Loop
@@ -99,7 +99,7 @@ Friend Class frmCTDesign
             NewVal = InputBox("Sensitivity field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a new value for sensitivity.", "Invalid Entry", "10")
             txtFrequency.Text = NewVal
         Loop
-        Do While ((CDbl(txtFrequency.Text) <= 0))
+        Do While Not IsNumeric(txtFrequency.Text) OrElse CDbl(txtFrequency.Text) <= 0
             NewVal = InputBox("Sensitivity field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a new value for sensitivity.", "Invalid Entry", "10")
             txtFrequency.Text = NewVal
         Loop
@@ -107,7 +107,7 @@ Friend Class frmCTDesign
             NewVal = InputBox("Current field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a new value for the primary current.", "Invalid Entry", "100")
             txtPriCurrent.Text = NewVal
         Loop
-        Do While ((CDbl(txtPriCurrent.Text) <= 0))
+        Do While Not IsNumeric(txtPriCurrent.Text) OrElse CDbl(txtPriCurrent.Text) <= 0
             NewVal = InputBox("Current field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a new value for the primary current.", "Invalid Entry", "100")
             txtPriCurrent.Text = NewVal
         Loop
@@ -115,7 +115,7 @@ Friend Class frmCTDesign
             NewVal = InputBox("Primary turns field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a value for primary turns.", "Invalid Entry", "1")
             txtRatio.Text = NewVal
         Loop
-        Do While ((CDbl(txtRatio.Text) <= 0))
+        Do While Not IsNumeric(txtRatio.Text) OrElse CDbl(txtRatio.Text) <= 0
             NewVal = InputBox("Primary turns field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a value for primary turns.", "Invalid Entry", "1")
             txtRatio.Text = NewVal
         Loop
@@ -125,7 +125,7 @@ Friend Class frmCTDesign
             NewVal = InputBox("Conductor size field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a value for conductor size.", "Invalid Entry", VB6.Format(0.1, "0.000"))
             txtCurDens.Text = NewVal
         Loop
-        Do While ((CDbl(txtCurDens.Text) <= 0))
+        Do While Not IsNumeric(txtCurDens.Text) OrElse CDbl(txtCurDens.Text) <= 0
             NewVal = InputBox("Conductor Size field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a value for conductor size.", "Invalid Entry", VB6.Format(0.1, "0.000"))
             txtCurDens.Text = NewVal
         Loop
@@ -133,7 +133,7 @@ Friend Class frmCTDesign
             NewVal = InputBox("Sensor thickness field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a value for sensor thickness.", "Invalid Entry", ".5")
             txtDutyCyc.Text = NewVal
         Loop
-        Do While ((CDbl(txtDutyCyc.Text) <= 0))
+        Do While Not IsNumeric(txtDutyCyc.Text) OrElse CDbl(txtDutyCyc.Text) <= 0
             NewVal = InputBox("Sensor thickness field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a value for sensor thickness.", "Invalid Entry", ".5")
             txtDutyCyc.Text = NewVal
         Loop
@@ -145,7 +145,7 @@ Friend Class frmCTDesign
     ''' must also be above zero. intError is always returned as 0.
     ''' </summary>
     Private Sub ErrorSMPS(ByRef intError As Integer)
-        Dim NewVal As Single
+        Dim NewVal As String
         intError = 0
         Do While IsNumeric(txtVoltage.Text) = False
             NewVal = InputBox("Voltage field requires a numeric entry." & Chr(13) & Chr(13) & "Please enter a value for Output Voltage.", "Invalid Entry", "0.5")
@@ -155,7 +155,7 @@ Friend Class frmCTDesign
             NewVal = InputBox("Frequency field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a new value for Frequency.", "Invalid Entry", "50")
             txtFrequency.Text = NewVal
         Loop
-        Do While ((CDbl(txtFrequency.Text) <= 0))
+        Do While Not IsNumeric(txtFrequency.Text) OrElse CDbl(txtFrequency.Text) <= 0
             NewVal = InputBox("Frequency field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a new value for Frequency.", "Invalid Entry", "50")
             txtFrequency.Text = NewVal
         Loop
@@ -163,7 +163,7 @@ Friend Class frmCTDesign
             NewVal = InputBox("Current field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a new value for the Primary Current.", "Invalid Entry", "10")
             txtPriCurrent.Text = NewVal
         Loop
-        Do While ((CDbl(txtPriCurrent.Text) <= 0))
+        Do While Not IsNumeric(txtPriCurrent.Text) OrElse CDbl(txtPriCurrent.Text) <= 0
             NewVal = InputBox("Current field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a new value for the Primary Current.", "Invalid Entry", "10")
             txtPriCurrent.Text = NewVal
         Loop
@@ -175,7 +175,7 @@ Friend Class frmCTDesign
             NewVal = InputBox("Turns Ratio field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a value for the Turns Ratio.", "Invalid Entry", "100")
             txtRatio.Text = NewVal
         Loop
-        Do While ((CDbl(txtRatio.Text) <= 0))
+        Do While Not IsNumeric(txtRatio.Text) OrElse CDbl(txtRatio.Text) <= 0
             NewVal = InputBox("Turns Ratio field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a value for the Turns Ratio.", "Invalid Entry", "100")
             txtRatio.Text = NewVal
         Loop
@@ -183,7 +183,7 @@ Friend Class frmCTDesign
             NewVal = InputBox("Current Density field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a value for Current Density.", "Invalid Entry", "400")
             txtCurDens.Text = NewVal
         Loop
-        Do While ((CDbl(txtCurDens.Text) <= 0))
+        Do While Not IsNumeric(txtCurDens.Text) OrElse CDbl(txtCurDens.Text) <= 0
             NewVal = InputBox("Current Density field requires a numeric entry greater than zero." & Chr(13) & Chr(13) & "Please enter a value for Current Density.", "Invalid Entry", "400")
             txtCurDens.Text = NewVal
         Loop
@@ -523,8 +523,7 @@ Friend Class frmCTDesign
         Dim sinOutVolts As Single
         Dim intSwitchingFreq As Single
 
-        ' Any failure from here on, including FileOpen on an empty name when the dialog is
-        ' cancelled, jumps to ErrorHandler. It returns without a message.
+        ' Any failure from here on jumps to ErrorHandler, which closes the file and says why.
         On Error GoTo ErrorHandler
 
         'Open common dialog control and then access avisual fil
@@ -544,9 +543,9 @@ Friend Class frmCTDesign
         cmnDialog1Open.FilterIndex = intFilter
         cmnDialog1Save.FilterIndex = intFilter
 
-        ' The same name is copied to the save dialog so that a later Save As starts on the file
-        ' just opened.
-        cmnDialog1Open.ShowDialog()
+        ' Cancel leaves the design as it is. The same name is copied to the save dialog so that a
+        ' later Save As starts on the file just opened.
+        If cmnDialog1Open.ShowDialog() <> DialogResult.OK Then Exit Sub
         cmnDialog1Save.FileName = cmnDialog1Open.FileName
 
         'open the file (read-only)
@@ -659,9 +658,10 @@ Friend Class frmCTDesign
         ' handlers have already put in the boxes.
         Exit Sub
 
-' The error path is silent and returns straight away.
+' The file is closed so that Open and Save As can use number 2 again.
 ErrorHandler:
-
+        FileClose(2)
+        MsgBox("The design file could not be read." & Chr(13) & Chr(13) & Err.Description, MsgBoxStyle.OkOnly, "Open Design")
 
     End Sub
 
@@ -810,9 +810,8 @@ ErrorHandler:
         cmnDialog1Open.FilterIndex = intFilter
         cmnDialog1Save.FilterIndex = intFilter
 
-        ' OpenMode.Output creates or truncates the file. Cancelling leaves an empty name, so
-        ' FileOpen fails and control goes to ErrorHandler.
-        cmnDialog1Save.ShowDialog()
+        ' OpenMode.Output creates or truncates the file, so Cancel leaves before it is opened.
+        If cmnDialog1Save.ShowDialog() <> DialogResult.OK Then Exit Sub
         cmnDialog1Open.FileName = cmnDialog1Save.FileName
 
         'open the file (write-only)
@@ -900,7 +899,7 @@ ErrorHandler:
         Exit Sub
 
 ErrorHandler:
-
+        MsgBox("The design could not be saved." & Chr(13) & Chr(13) & Err.Description, MsgBoxStyle.OkOnly, "Save Design As")
     End Sub
     ''' <summary>
     ''' Each thickness handler recalculates only when its button becomes checked. CheckedChanged

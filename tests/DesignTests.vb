@@ -44,7 +44,7 @@ Public Class DesignTests
 
     <Fact>
     Public Sub Calculate_PromptsUntilEachBoxIsValid()
-        Using Boxes As New Dialogs("0", "25", "7", "4"), Main As New frmCTDesign
+        Using Boxes As New Dialogs("x", "0", "25", "", "7", "4"), Main As New frmCTDesign
             Main.Show()
             Main.txtFrequency.Text = ""
             Main.cmdCalculate.PerformClick()
@@ -54,7 +54,10 @@ Public Class DesignTests
             Main.optHall.Checked = True
             Main.txtRatio.Text = "x"
             Main.cmdCalculate.PerformClick()
-            Assert.Equal({"Frequency field requires a numeric entry greater than zero.", "Frequency field requires a numeric entry greater than zero.", "Burden Resistance field requires a numeric entry greater than zero.", "Primary turns field requires a numeric entry greater than zero."}, Boxes.Seen.Skip(1).Select(Function(Box) Box.Split({": ", "Please"}, StringSplitOptions.None)(1).Trim()))
+            ' Text and an empty reply, as Cancel gives, are asked for again.
+            Dim Frequency As String = "Frequency field requires a numeric entry greater than zero."
+            Dim Burden As String = "Burden Resistance field requires a numeric entry greater than zero."
+            Assert.Equal({Frequency, Frequency, Frequency, Burden, Burden, "Primary turns field requires a numeric entry greater than zero."}, Boxes.Seen.Skip(1).Select(Function(Box) Box.Split({": ", "Please"}, StringSplitOptions.None)(1).Trim()))
             Assert.Equal("4", Main.txtRatio.Text)
             ' Four primary turns: the sensitivity range is 4 * 100 A / 200 G.
             Assert.Equal("2.000", Main.txtActualL.Text)

@@ -1,14 +1,15 @@
 ''' <summary>
 ''' Answers the modal boxes that the form opens while a test drives it, as a user would. The newest
 ''' box is recorded as its caption and its labels' text, its text box gets the next reply, and its
-''' accept button is pressed; past twenty boxes each is cancelled, so a box that keeps coming
-''' back fails the test instead of hanging it. The timer ticks on the test's thread, inside the
-''' box's message loop.
+''' accept button is pressed. While Cancelling is set, and past twenty boxes, each is cancelled
+''' instead, so a box that keeps coming back fails the test instead of hanging it. The timer
+''' ticks on the test's thread, inside the box's message loop.
 ''' </summary>
 Friend NotInheritable Class Dialogs
     Implements IDisposable
 
     Public ReadOnly Seen As New List(Of String)
+    Public Cancelling As Boolean
     Private ReadOnly Replies As Queue(Of String)
     Private Answering As Form
     Private WithEvents Ticker As New Timer With {.Interval = 50}
@@ -29,7 +30,7 @@ Friend NotInheritable Class Dialogs
         ' Pressed after this tick returns, so that a box the button opens gets ticks of its own.
         Box.BeginInvoke(New MethodInvoker(Sub()
                                               Answering = Nothing
-                                              If Seen.Count > 20 Then
+                                              If Cancelling OrElse Seen.Count > 20 Then
                                                   Box.DialogResult = DialogResult.Cancel
                                               Else
                                                   CType(Box.AcceptButton, Button).PerformClick()

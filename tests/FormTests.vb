@@ -70,6 +70,48 @@ Public Class FormTests
         File.Delete(DesignFile)
     End Sub
 
+    <Fact>
+    Public Sub CancelledOpenAndSaveAs_KeepTheEditsAndTheFile()
+        Dim DesignFile As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".sps")
+        Using Boxes As New Dialogs(), Main As New frmCTDesign
+            Main.Show()
+            Main.cmnDialog1Save.FileName = DesignFile
+            Main.mnuSaveAs_Click(Main.mnuSaveAs, EventArgs.Empty)
+            Main.cmnDialog1Open.FileName = DesignFile
+            Main.mnuOpen_Click(Main.mnuOpen, EventArgs.Empty)
+            Dim Saved As String = File.ReadAllText(DesignFile)
+            Main.txtVoltage.Text = "3"
+            Boxes.Cancelling = True
+            Main.mnuOpen_Click(Main.mnuOpen, EventArgs.Empty)
+            Assert.Equal("3", Main.txtVoltage.Text)
+            Main.mnuSaveAs_Click(Main.mnuSaveAs, EventArgs.Empty)
+            Assert.Equal(Saved, File.ReadAllText(DesignFile))
+        End Using
+        File.Delete(DesignFile)
+    End Sub
+
+    ''' <summary>
+    ''' The file ends after a burden that is not a number, and no file can be made in /proc.
+    ''' </summary>
+    <Fact>
+    Public Sub FailedOpenAndSave_SayWhyAndFreeTheFile()
+        Dim DesignFile As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".tct")
+        File.WriteAllText(DesignFile, "2" & vbCrLf & """x""" & vbCrLf)
+        Using Boxes As New Dialogs(), Main As New frmCTDesign
+            Main.Show()
+            Main.cmnDialog1Open.FileName = DesignFile
+            Main.mnuOpen_Click(Main.mnuOpen, EventArgs.Empty)
+            Assert.StartsWith("Open Design: ", Boxes.Seen.Last())
+            Main.cmnDialog1Save.FileName = "/proc/" & Path.GetFileName(DesignFile)
+            Main.mnuSaveAs_Click(Main.mnuSaveAs, EventArgs.Empty)
+            Assert.StartsWith("Save Design As: ", Boxes.Seen.Last())
+            Main.cmnDialog1Save.FileName = DesignFile
+            Main.mnuSaveAs_Click(Main.mnuSaveAs, EventArgs.Empty)
+            Assert.StartsWith("2" & vbCrLf & """5""", File.ReadAllText(DesignFile))
+        End Using
+        File.Delete(DesignFile)
+    End Sub
+
     ''' <summary>
     ''' Prints to the system's default printer, which .ci/run sets up as cups-pdf writing to ~/PDF,
     ''' and reads the page back with pdftotext.
