@@ -511,17 +511,17 @@ Friend Class frmCTDesign
         Dim intFilter As Integer
         Dim intMatType As Integer
         Dim intThickness As Integer
-        Dim vinVoutValue As Single
-        Dim intFreqValue As Single
-        Dim dblIpriValue As Single
+        Dim sngVoutValue As Single
+        Dim sngFreqValue As Single
+        Dim sngIpriValue As Single
         Dim sinDutyCycValue As Single
         Dim sinTurnsRatioValue As Single
         Dim sinCurDensitiesValue As Single
         Dim sinHallVoutValue As Single
         Dim sngHallFreqValue As Single
-        Dim curHallCurDensValue As Single
+        Dim sngHallCurDensValue As Single
         Dim sinOutVolts As Single
-        Dim intSwitchingFreq As Single
+        Dim sngSwitchingFreq As Single
 
         ' Any failure from here on jumps to ErrorHandler, which closes the file and says why.
         On Error GoTo ErrorHandler
@@ -563,12 +563,12 @@ Friend Class frmCTDesign
                 optTradCT.Checked = True
                 ' Each value is read into a Single and written back with CStr, so the text is
                 ' normalized. For example, "0.50" comes back as "0.5".
-                Input(2, vinVoutValue)
-                txtVoltage.Text = CStr(vinVoutValue)
-                Input(2, intFreqValue)
-                txtFrequency.Text = CStr(intFreqValue)
-                Input(2, dblIpriValue)
-                txtPriCurrent.Text = CStr(dblIpriValue)
+                Input(2, sngVoutValue)
+                txtVoltage.Text = CStr(sngVoutValue)
+                Input(2, sngFreqValue)
+                txtFrequency.Text = CStr(sngFreqValue)
+                Input(2, sngIpriValue)
+                txtPriCurrent.Text = CStr(sngIpriValue)
                 Input(2, sinDutyCycValue)
                 txtDutyCyc.Text = CStr(sinDutyCycValue)
                 Input(2, sinTurnsRatioValue)
@@ -605,14 +605,14 @@ Friend Class frmCTDesign
                 txtVoltage.Text = CStr(sinHallVoutValue)
                 Input(2, sngHallFreqValue)
                 txtFrequency.Text = CStr(sngHallFreqValue)
-                Input(2, dblIpriValue)
-                txtPriCurrent.Text = CStr(dblIpriValue)
+                Input(2, sngIpriValue)
+                txtPriCurrent.Text = CStr(sngIpriValue)
                 Input(2, sinDutyCycValue)
                 txtDutyCyc.Text = CStr(sinDutyCycValue)
                 Input(2, sinTurnsRatioValue)
                 txtRatio.Text = CStr(sinTurnsRatioValue)
-                Input(2, curHallCurDensValue)
-                txtCurDens.Text = CStr(curHallCurDensValue)
+                Input(2, sngHallCurDensValue)
+                txtCurDens.Text = CStr(sngHallCurDensValue)
                 Input(2, intMatType)
                 Select Case intMatType
                     Case 1
@@ -626,10 +626,10 @@ Friend Class frmCTDesign
                 optSMPS.Checked = True
                 Input(2, sinOutVolts)
                 txtVoltage.Text = CStr(sinOutVolts)
-                Input(2, intSwitchingFreq)
-                txtFrequency.Text = CStr(intSwitchingFreq)
-                Input(2, dblIpriValue)
-                txtPriCurrent.Text = CStr(dblIpriValue)
+                Input(2, sngSwitchingFreq)
+                txtFrequency.Text = CStr(sngSwitchingFreq)
+                Input(2, sngIpriValue)
+                txtPriCurrent.Text = CStr(sngIpriValue)
                 Input(2, sinDutyCycValue)
                 txtDutyCyc.Text = CStr(sinDutyCycValue)
                 Input(2, sinTurnsRatioValue)
@@ -781,8 +781,8 @@ ErrorHandler:
 
         Dim intDesignType As Short
         Dim intFilter As Integer
-        Dim strMatType As Short
-        Dim strThickness As Short
+        Dim intMatType As Short
+        Dim intThickness As Short
         Dim strFilterName As String
 
         ' intDesignType is never read after this.
@@ -835,25 +835,25 @@ ErrorHandler:
                 ' whatever the options are labelled in the current mode. If none is checked, 0 is
                 ' written, and on open that leaves the selection unchanged.
                 If optFperm.Checked = True Then
-                    strMatType = 1
+                    intMatType = 1
                 ElseIf optJperm.Checked = True Then
-                    strMatType = 2
+                    intMatType = 2
                 ElseIf optWperm.Checked Then
-                    strMatType = 3
+                    intMatType = 3
                 End If
                 ' On reading the file, this code has to come before the thickness. See the
                 ' thickness read in mnuOpen_Click.
-                WriteLine(2, strMatType)
+                WriteLine(2, intMatType)
                 If opt1mil.Checked = True Then
-                    strThickness = 1
+                    intThickness = 1
                 ElseIf opt2mil.Checked = True Then
-                    strThickness = 2
+                    intThickness = 2
                 ElseIf opt4mil.Checked = True Then
-                    strThickness = 4
+                    intThickness = 4
                 End If
                 ' Thickness codes are 1, 2 or 4 for 1, 2 and 4 mil. If no thickness option is
                 ' checked, 0 is written.
-                WriteLine(2, strThickness)
+                WriteLine(2, intThickness)
             Case 3 'this is a hall effect transformer file
                 WriteLine(2, txtVoltage.Text)
                 WriteLine(2, txtFrequency.Text)
@@ -862,13 +862,13 @@ ErrorHandler:
                 WriteLine(2, txtRatio.Text)
                 WriteLine(2, txtCurDens.Text)
                 If optFperm.Checked = True Then
-                    strMatType = 1
+                    intMatType = 1
                 ElseIf optJperm.Checked = True Then
-                    strMatType = 2
+                    intMatType = 2
                 ElseIf optWperm.Checked Then
-                    strMatType = 3
+                    intMatType = 3
                 End If
-                WriteLine(2, strMatType)
+                WriteLine(2, intMatType)
                 ' strFilterName is never assigned, so these lines clear the file name in both
                 ' dialogs.
                 cmnDialog1Open.FileName = strFilterName
@@ -881,13 +881,13 @@ ErrorHandler:
                 WriteLine(2, txtRatio.Text)
                 WriteLine(2, txtCurDens.Text)
                 If optFperm.Checked = True Then
-                    strMatType = 1
+                    intMatType = 1
                 ElseIf optJperm.Checked = True Then
-                    strMatType = 2
+                    intMatType = 2
                 ElseIf optWperm.Checked Then
-                    strMatType = 3
+                    intMatType = 3
                 End If
-                WriteLine(2, strMatType)
+                WriteLine(2, intMatType)
         End Select
         ' Clears both dialog names after every save, so the next Open or Save As starts without a
         ' preselected file.
