@@ -779,14 +779,10 @@ ErrorHandler:
     Public Sub mnuSaveAs_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSaveAs.Click
         On Error GoTo ErrorHandler
 
-        Dim intDesignType As Short
         Dim intFilter As Integer
         Dim intMatType As Short
         Dim intThickness As Short
-        Dim strFilterName As String
 
-        ' intDesignType is never read after this.
-        intDesignType = 0
         'Open common dialog control and then access avisual fil
         cmnDialog1Open.Filter = "All Files (*.*)|*.*|Trad CT Files (*.tct)|*.tct|Hall Effect Files (*.hef)|*.hef|SMPS Files (*.sps)|*.sps"
         cmnDialog1Save.Filter = "All Files (*.*)|*.*|Trad CT Files (*.tct)|*.tct|Hall Effect Files (*.hef)|*.hef|SMPS Files (*.sps)|*.sps"
@@ -869,10 +865,8 @@ ErrorHandler:
                     intMatType = 3
                 End If
                 WriteLine(2, intMatType)
-                ' strFilterName is never assigned, so these lines clear the file name in both
-                ' dialogs.
-                cmnDialog1Open.FileName = strFilterName
-                cmnDialog1Save.FileName = strFilterName
+                cmnDialog1Open.FileName = Nothing
+                cmnDialog1Save.FileName = Nothing
             Case 4 'this is an SMPS CT file
                 WriteLine(2, txtVoltage.Text)
                 WriteLine(2, txtFrequency.Text)
@@ -891,8 +885,8 @@ ErrorHandler:
         End Select
         ' Clears both dialog names after every save, so the next Open or Save As starts without a
         ' preselected file.
-        cmnDialog1Open.FileName = strFilterName
-        cmnDialog1Save.FileName = strFilterName
+        cmnDialog1Open.FileName = Nothing
+        cmnDialog1Save.FileName = Nothing
         ' This frees file number 2, which mnuOpen_Click also uses.
         FileClose(2)
 
