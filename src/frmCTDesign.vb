@@ -252,16 +252,12 @@ Friend Class frmCTDesign
         AWGTable(41, 1) = 7.84 : AWGTable(41, 2) = 0.0036 : AWGTable(41, 3) = 1423
         AWGTable(42, 1) = 6.25 : AWGTable(42, 2) = 0.0032 : AWGTable(42, 3) = 1659
 
-        Dim tempDia As Single
-
         ' CInt rounds before indexing. The next line relies on the implicit Single-to-Integer
         ' conversion allowed by Option Strict Off, which rounds the same way, so both lookups hit
         ' the same row.
-        tempDia = CSng(AWGTable(CInt(AWG), 2))
+        WireDia = CSng(AWGTable(CInt(AWG), 2))
         DCR = CSng(AWGTable(AWG, 3)) 'DCR is in ohms per kft. this must be entered into the function with the value of DCR the function returns
         'dcr becomes a module-level variable
-
-        WireDia = tempDia
     End Function
     ''' <summary>
     ''' Designs a CT for a switching power supply. txtFrequency is in kHz and txtDutyCyc is the
