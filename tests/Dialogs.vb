@@ -33,7 +33,7 @@ Friend NotInheritable Class Dialogs
                                               If Cancelling OrElse Seen.Count > 20 Then
                                                   Box.DialogResult = DialogResult.Cancel
                                               Else
-                                                  CType(Box.AcceptButton, Button).PerformClick()
+                                                  Box.AcceptButton.PerformClick()
                                               End If
                                           End Sub))
     End Sub
